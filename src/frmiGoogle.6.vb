@@ -1,0 +1,434 @@
+Partial Public Class frmiGoogle
+	Inherits System.Windows.Forms.Form
+	
+	Private WithEvents GoogleMailNotifier As TaskBarNotifier
+	Private WithEvents LiveUpdateNotifier As TaskBarNotifier
+	Private WithEvents LiveAdsNotifier As TaskBarNotifier
+	
+#Region "Initialization"
+	
+#Region "Declarations"
+	
+#End Region
+	
+	Private Sub Initialization_Tooltips()
+		On Error Resume Next 'INITIALIZES ToolTips
+		Dim ToolTip As New ToolTip
+		ToolTip.AutoPopDelay = 5000
+		ToolTip.InitialDelay = 1000
+		ToolTip.ReshowDelay = 500
+		ToolTip.ShowAlways = True
+		ToolTip.SetToolTip(picGeneral, "General")
+		ToolTip.SetToolTip(picGoogleSearch, "Google Search")
+		ToolTip.SetToolTip(picGoogleMail, "Google Mail")
+		ToolTip.SetToolTip(picDesktopSearch, "Desktop Search")
+		ToolTip.SetToolTip(picNewsSearch, "News Search")
+		ToolTip.SetToolTip(picSettings, "Settings")
+		ToolTip.SetToolTip(picSupport, "Support")
+	End Sub
+	
+	Private Sub Initialization_ReadXML()
+		On Error Resume Next 'INITIALIZES pulling Data from XML
+		Dim loop1 As Integer
+		Dim rowCount As Integer
+		Dim MD5Identification = New DataSet
+		MD5Identification.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
+		rowCount = MD5Identification.Tables(0).Rows.Count
+		If MD5Identification.Tables(0).Rows(loop1).Item("firsttimeuser") = "No" Then
+			Me.Show()
+			lblVersion.Text = MD5Identification.Tables(0).Rows(loop1).Item("version")
+			lblDistribution.Text = MD5Identification.Tables(0).Rows(loop1).Item("distribution")
+			lblGoogleSearches.Text = MD5Identification.Tables(0).Rows(loop1).Item("googlesearches")
+			lblCheckedMail.Text = MD5Identification.Tables(0).Rows(loop1).Item("checkedmail")
+			lblDesktopSearches.Text = MD5Identification.Tables(0).Rows(loop1).Item("desktopsearches")
+			lblNewsSearches.Text = MD5Identification.Tables(0).Rows(loop1).Item("newssearches")
+			If MD5Identification.Tables(0).Rows(loop1).Item("uniqueid") <> "" Then
+				txtUniqueID.Text = MD5Identification.Tables(0).Rows(loop1).Item("uniqueid")
+			Else
+				txtUniqueID.Text = DUMMY
+			End If
+			txtLicenceKey.Text = MD5Identification.Tables(0).Rows(loop1).Item("licencekey")
+			txtUser.Text = MD5Identification.Tables(0).Rows(loop1).Item("gmailusername")
+			txtPass.Text = MD5Identification.Tables(0).Rows(loop1).Item("gmailpassword")
+			rbnDailyTopStories.Checked = MD5Identification.Tables(0).Rows(loop1).Item("dailytopstories")
+			rbnGadgetsGizmos.Checked = MD5Identification.Tables(0).Rows(loop1).Item("gadgetsgizmos")
+			rbnISITInfrastructure.Checked = MD5Identification.Tables(0).Rows(loop1).Item("isitinfrastructure")
+			rbnMedicalTechnologyNews.Checked = MD5Identification.Tables(0).Rows(loop1).Item("medicaltechnologynews")
+			rbnAutosTransportation.Checked = MD5Identification.Tables(0).Rows(loop1).Item("autostransportation")
+			rbnGamesGaming.Checked = MD5Identification.Tables(0).Rows(loop1).Item("gamesgaming")
+			rbnDigitalEntertainmentNews.Checked = MD5Identification.Tables(0).Rows(loop1).Item("digitalentertainmentnews")
+			rbnMacintoshNews.Checked = MD5Identification.Tables(0).Rows(loop1).Item("macintoshnews")
+			rbnWirelessNews.Checked = MD5Identification.Tables(0).Rows(loop1).Item("wirelessnews")
+			rbneBusiness.Checked = MD5Identification.Tables(0).Rows(loop1).Item("ebusiness")
+			rbnPrivacySecurityIssues.Checked = MD5Identification.Tables(0).Rows(loop1).Item("privacysecurityissues")
+			chkRunStartup.Checked = MD5Identification.Tables(0).Rows(loop1).Item("runstartup")
+		Else
+			Me.Hide()
+			Dim ActivationWelcome As New Form
+			ActivationWelcome.Show()
+		End If
+	End Sub
+	
+#End Region
+	
+#Region "Skin"
+	
+#Region "Declarations"
+	
+#End Region
+	
+	Private Sub Skin_PreInitialization()
+		On Error Resume Next 'SKINS the form before initialization takes place
+		Me.Text = "iGoogle " & Distribution & " - Initializing..."
+		grbiGoogleFeatures.Visible = False
+		grbGeneral.Visible = False
+		grbGoogleSearch.Visible = False
+		grbGoogleMail.Visible = False
+		grbDesktopSearch.Visible = False
+		grbNewsSearch.Visible = False
+		grbSettings.Visible = False
+		grbSupport.Visible = False
+	End Sub
+	
+	Private Sub Skin_PostInitialization()
+		On Error Resume Next 'SKINS the form after initialization is complete
+		Panel.Visible = False
+		piciGoogle.Visible = False
+		lbliGoogle.Visible = False
+		lblInitialization.Visible = False
+		CProgressBar.Visible = False
+		lblValidation.Visible = False
+		lblGUI.Visible = False
+		lblDatabase.Visible = False
+		lblUpdates.Visible = False
+		lblEmail.Visible = False
+	End Sub
+	
+	Private Sub Skin_Distribution()
+		On Error Resume Next 'SKINS the form based on current distribution being used
+		If Distribution = "Lite" Then Exit Sub
+		If Distribution = "Plus" Then
+		End If
+	End Sub
+	
+	Private Sub Skin_General()
+		On Error Resume Next 'SKINS the form for general panel
+		grbiGoogleFeatures.Visible = True
+		grbGeneral.Visible = True
+		grbGoogleSearch.Visible = False
+		grbGoogleMail.Visible = False
+		grbDesktopSearch.Visible = False
+		grbNewsSearch.Visible = False
+		grbSettings.Visible = False
+		grbSupport.Visible = False
+		Skin_Distribution() 'SKINS the form for general panel based on current distribution being used
+	End Sub
+	
+	Private Sub Skin_GoogleSearch()
+		On Error Resume Next 'SKINS the form for google search panel
+		grbGeneral.Visible = False
+		grbGoogleSearch.Visible = True
+		grbGoogleMail.Visible = False
+		grbDesktopSearch.Visible = False
+		grbNewsSearch.Visible = False
+		grbSettings.Visible = False
+		grbSupport.Visible = False
+		Skin_Distribution() 'SKINS the form for google search panel based on current distribution being used
+	End Sub
+	
+	Private Sub Skin_GoogleMail()
+		On Error Resume Next 'SKINS the form for google mail panel
+		grbGeneral.Visible = False
+		grbGoogleSearch.Visible = False
+		grbGoogleMail.Visible = True
+		grbDesktopSearch.Visible = False
+		grbNewsSearch.Visible = False
+		grbSettings.Visible = False
+		grbSupport.Visible = False
+		Skin_Distribution() 'SKINS the form for google mail panel based on current distribution being used
+	End Sub
+	
+	Private Sub Skin_DesktopSearch()
+		On Error Resume Next 'SKINS the form for desktop search panel
+		grbGeneral.Visible = False
+		grbGoogleSearch.Visible = False
+		grbGoogleMail.Visible = False
+		grbDesktopSearch.Visible = True
+		grbNewsSearch.Visible = False
+		grbSettings.Visible = False
+		grbSupport.Visible = False
+		Skin_Distribution() 'SKINS the form for desktop search panel based on current distribution being used
+	End Sub
+	
+	Private Sub Skin_NewsSearch()
+		On Error Resume Next 'SKINS the form for news search panel
+		grbGeneral.Visible = False
+		grbGoogleSearch.Visible = False
+		grbGoogleMail.Visible = False
+		grbDesktopSearch.Visible = False
+		grbNewsSearch.Visible = True
+		grbSettings.Visible = False
+		grbSupport.Visible = False
+		'This feature is in development and will be made available in the next realease
+	End Sub
+	
+	Private Sub Skin_Settings()
+		On Error Resume Next 'SKINS the form for settings panel
+		grbGeneral.Visible = False
+		grbGoogleSearch.Visible = False
+		grbGoogleMail.Visible = False
+		grbDesktopSearch.Visible = False
+		grbNewsSearch.Visible = False
+		grbSettings.Visible = True
+		grbSupport.Visible = False
+		Skin_Distribution() 'SKINS the form for settings panel based on current distribution being used
+	End Sub
+	
+	Private Sub Skin_Support()
+		On Error Resume Next 'SKINS the form for support panel
+		grbGeneral.Visible = False
+		grbGoogleSearch.Visible = False
+		grbGoogleMail.Visible = False
+		grbDesktopSearch.Visible = False
+		grbNewsSearch.Visible = False
+		grbSettings.Visible = False
+		grbSupport.Visible = True
+		Skin_Distribution() 'SKINS the form for support panel based on current distribution being used
+	End Sub
+	
+	Private Sub Skin_Ready()
+		On Error Resume Next 'SKINS the form for ready title
+		Me.Text = "iGoogle " & Distribution & " - Ready..."
+		Me.Focus()
+	End Sub
+	
+	Private Sub Skin_CheckingMail()
+		On Error Resume Next 'SKINS the form for checking mail title
+		Me.Text = "iGoogle " & Distribution & " - Checking Mail..."
+	End Sub
+	
+	Private Sub Skin_CheckingForUpdates()
+		On Error Resume Next 'SKINS the form for checking for updates title
+		Me.Text = "iGoogle " & Distribution & " - Checking For Updates..."
+	End Sub
+	
+	Private Sub Skin_Searching()
+		On Error Resume Next 'SKINS the form for searching title
+		Me.Text = "iGoogle " & Distribution & " - Searching..."
+	End Sub
+	
+#End Region
+	
+#Region "Validation"
+	
+	Private Sub Validation_LastModified()
+		'This function is used to determine if the settings.xml file has been modified
+		'if the file is modified outside of the iGoogle environment the copy is reported as illegal
+		Dim loop1 As Integer
+		Dim MD5Identification = New DataSet
+		Dim lastmodified As String
+		Dim lastwritetime As String
+		MD5Identification.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
+		lastmodified = MD5Identification.Tables(0).Rows(loop1).Item("lastmodified")
+		lastwritetime = des.Encrypt(CStr(System.IO.File.GetLastWriteTime(Application.StartupPath & "\data\settings.xml")))
+		lastmodified = des.Decrypt(lastmodified)
+		lastwritetime = des.Decrypt(lastwritetime)
+		If Mid(lastmodified, 12, 6) <> Mid(lastwritetime, 12, 6) Then
+			Me.Hide()
+			tmrInitialization.Enabled = False
+			icoiGoogle.Icon = Nothing
+			IllegalCopyMessage = "Your  iGoogle  copy  appears  to  be  illegal.  Ref  Illegal  Copy.  See  the  iGoogle  User  Manual  for  more  information."
+			Dim IllegalCopy As New frmIllegalCopy
+			IllegalCopy.ShowDialog()
+		End If
+	End Sub
+	
+#End Region
+	
+#Region "Live"
+	
+#Region "Live Update"
+	
+	Private Sub LiveUpdate_GetUpdate()
+		On Error Resume Next 'LIVE check for updates
+		Dim loop1 As Integer
+		Dim iGoogleData As DataSet
+		Dim UpdateData = New DataSet
+		UpdateData.ReadXml("http://updates.vendor.example/webservice/live/update.xml", XmlReadMode.Auto)
+		iGoogleData = New DataSet
+		iGoogleData.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
+		If UpdateData.Tables(0).Rows(loop1).Item("version") > iGoogleData.Tables(0).Rows(loop1).Item("version") Then
+			With LiveUpdateNotifier
+				LiveUpdateNotifier = New TaskBarNotifier
+				.SetBackgroundBitmap("10_livenotify.bmp", Color.FromArgb(255, 0, 255))
+				.SetCloseBitmap("11_closenotify.bmp", Color.FromArgb(255, 0, 255), New Point(127, 8))
+				.TitleRectangle = New Rectangle(60, 20, 120, 25)
+				.TextRectangle = New Rectangle(5, 65, 175, 75)
+				.NormalTitleFont = New Font("Tahoma", 8)
+				.NormalContentFont = New Font("Tahoma", 8)
+				.NormalTitleColor = Color.Green
+				.NormalContentColor = Color.Black
+				.CloseButtonClickEnabled = True
+				.TitleClickEnabled = False
+				.TextClickEnabled = False
+				.DrawTextFocusRect = True
+				.KeepVisibleOnMouseOver = True
+				.ReShowOnMouseOver = False
+				.Show(UpdateData.Tables(0).Rows(loop1).Item("title"), "A newer version of iGoogle is available!" & vbNewLine & vbNewLine & "You will automatically be directed to the download.", Integer.Parse("500"), Integer.Parse("3000"), Integer.Parse("500"))
+				System.Diagnostics.Process.Start(UpdateData.Tables(0).Rows(loop1).Item("url"))
+			End With
+		End If
+		tmrLiveUpdate.Enabled = True
+	End Sub
+	
+#End Region
+	
+#Region "Live Tips"
+	
+	Private Sub LiveTips_GetTips()
+		On Error Resume Next 'LIVE load tips
+		Dim LiveTips = New DataSet
+		LiveTips.ReadXml("http://updates.vendor.example/webservice/live/tips.xml")
+		grdTips.DataMember = "tip"
+		grdTips.DataSource = LiveTips
+		lblTips.Text = Strings.Left(grdTips.Item(i, 0), 200)
+		tmrTips.Enabled = True
+	End Sub
+	
+#End Region
+	
+#Region "Live Ads"
+	
+	Private Sub LiveAds_GetAds()
+		On Error Resume Next 'LIVE load ads
+		If Distribution = "Lite" Then
+			Dim LiveAds = New DataSet
+			LiveAds.ReadXml("http://updates.vendor.example/webservice/live/ads.xml")
+			grdAds.DataMember = "ad"
+			grdAds.DataSource = LiveAds
+			tmrAds.Enabled = True
+		End If
+	End Sub
+	
+#End Region
+	
+#End Region
+	
+#Region "Search"
+	
+#Region "Google Search"
+	
+	Private Sub GoogleSearch_Search(ByVal startvalue, ByVal endvalue)
+		On Error Resume Next 'SEARCH GoogleSearch
+		lblTotalResults.Text = ""
+		lblSearchTime.Text = ""
+		lblSpellingStatus.Text = ""
+		lblSpellingSuggestion.Text = ""
+		lblDefinitionStatus.Text = ""
+		lblDefinitionSuggestion.Text = ""
+		lblRelatedStatus.Text = ""
+		lblRelatedSuggestion.Text = ""
+		lblMoreResults.Text = ""
+		Dim service = New iGoogle.com.google.api.GoogleSearchService
+		Dim result As iGoogle.com.google.api.GoogleSearchResult
+		Dim sUrl As Object() = Nothing
+		Dim i As Integer
+		Dim GoogleSearchData = New DataSet()
+		Dim LicenceKey As String = txtLicenceKey.Text
+		result = service.doGoogleSearch(LicenceKey, GoogleSearch, CInt(startvalue), CInt(endvalue), False, "", False, "", "", "")
+		ReDim sUrl(result.estimatedTotalResultsCount - 1)
+		spellsuggestion = service.doSpellingSuggestion(LicenceKey, GoogleSearch)
+		If spellsuggestion <> "" Then
+			lblTotalResults.Text = "Total Results Found : " & CStr(result.estimatedTotalResultsCount)
+			lblSearchTime.Text = "Searched In: " & CDbl(result.searchTime) & " seconds"
+			lblSpellingStatus.Text = "Did you mean:"
+			lblSpellingSuggestion.Enabled = True
+			lblSpellingSuggestion.Text = spellsuggestion
+			lblDefinitionStatus.Text = "Google's definition for:"
+			lblDefinitionSuggestion.Text = txtGoogleSearch.Text
+			lblRelatedStatus.Text = "Related:"
+			lblRelatedSuggestion.Text = "Similar Pages"
+			lblMoreResults.Text = "More Results"
+		Else
+			lblTotalResults.Text = "Total Results Found : " & CStr(result.estimatedTotalResultsCount)
+			lblSearchTime.Text = "Searched In: " & CDbl(result.searchTime) & " seconds"
+			lblSpellingStatus.Text = "Did you mean:"
+			lblSpellingSuggestion.Enabled = False
+			lblSpellingSuggestion.Text = "No spelling suggestions available!"
+			lblDefinitionStatus.Text = "Google's definition for:"
+			lblDefinitionSuggestion.Text = txtGoogleSearch.Text
+			lblRelatedStatus.Text = "Related:"
+			lblRelatedSuggestion.Text = "Similar Pages"
+			lblMoreResults.Text = "More Results"
+		End If
+		For i = 0 To result.resultElements.GetUpperBound(0)
+			sUrl(i) = result.resultElements(i).title
+			'Cleaning the title by suppressing the <b> and </b>
+			result.resultElements(i).title = Replace(Replace(result.resultElements(i).title, "<b>", "", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
+			result.resultElements(i).title = Replace(Replace(result.resultElements(i).title, "</b>", "", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
+			rtbGoogleSearch.AppendText(vbNewLine)
+			rtbGoogleSearch.AppendText("Title: ")
+			rtbGoogleSearch.SelectionColor = System.Drawing.Color.Green
+			rtbGoogleSearch.AppendText(result.resultElements(i).title)
+			rtbGoogleSearch.AppendText(vbNewLine)
+			'Cleaning the snippet by suppressing the <b>, </b> and <br>
+			result.resultElements(i).snippet = Replace(Replace(result.resultElements(i).snippet, "<b>", "", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
+			result.resultElements(i).snippet = Replace(Replace(result.resultElements(i).snippet, "</b>", "", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
+			result.resultElements(i).snippet = Replace(Replace(result.resultElements(i).snippet, "<br>", " ", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
+			rtbGoogleSearch.AppendText("Description: " & CStr(result.resultElements(i).snippet))
+			rtbGoogleSearch.AppendText(vbNewLine)
+			rtbGoogleSearch.AppendText("URL: " & CStr(result.resultElements(i).URL))
+			rtbGoogleSearch.AppendText(vbNewLine)
+			rtbGoogleSearch.AppendText("Cache: " & CStr(result.resultElements(i).cachedSize))
+			rtbGoogleSearch.AppendText(vbNewLine)
+		Next i
+	End Sub
+	
+#End Region
+	
+#End Region
+	
+#Region "Termination"
+	
+	Private Sub GoogleSearch_GoogleSearches()
+		On Error Resume Next 'TERMINATION increment the googlesearches by 1
+		Dim loop1 As Integer
+		Dim rowCount As Integer
+		Dim GoogleSearchesDS = New DataSet
+		GoogleSearchesDS.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
+		rowCount = GoogleSearchesDS.Tables(0).Rows.Count
+		GoogleSearches = GoogleSearchesDS.Tables(0).Rows(loop1).Item("googlesearches")
+		GoogleSearches = GoogleSearches + 1
+		Termination_WriteXML()
+	End Sub
+	
+#End Region
+	
+#Region "Google Mail"
+	
+	Private WithEvents Session As Johnvey.GmailAgent.GmailSession
+	
+	Private Sub GoogleMail_Login()
+		On Error Resume Next 'LOGIN to google mail and check for unread messages
+		Session.Username = txtUser.Text & "@gmail.com"
+		Session.Password = txtPass.Text
+		Dim Response As Object = Gmail.Refresh(Session)
+		If iCount = 0 Then
+			sNew = CStr(Session.UnreadThreads.Count)
+			iCount = iCount + 1
+		End If
+		If Response = Johnvey.GmailAgent.GmailAdapter.RequestResponseType.Success Then
+			lblAccountStatus.Text = "You have " & CStr(Session.UnreadThreads.Count) & " unread message(s)."
+			GoogleMail_AddEmails()
+			GoogleMail_CheckedMail()
+		Else
+			lblQuickAccountStatus.Text = "Invalid Gmail username and/or password."
+			lblAccountStatus.Text = lblQuickAccountStatus.Text
+		End If
+		lblQuickAccountStatus.Text = lblAccountStatus.Text
+		tmrGoogleMail.Enabled = True
+	End Sub
+	
+#End Region
+	
+End Class
