@@ -126,7 +126,7 @@ Partial Public Class frmFirstTimeUser
 
     End Sub
 
-    Private Sub FirstTimeRun_Validation()
+    Friend Sub FirstTimeRun_Validation()
 
         Dim SettingsSet As DataSet = New DataSet()
 

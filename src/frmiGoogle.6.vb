@@ -402,11 +402,69 @@ Partial Public Class frmiGoogle
 		Termination_WriteXML()
 	End Sub
 	
+	Private Sub Termination_WriteXML()
+		On Error Resume Next 'TERMINATION write the settings.xml anew, keeping the counts no job raised
+		GoogleSearches = Math.Max(GoogleSearches, Val(lblGoogleSearches.Text))
+		CheckedMail = Math.Max(CheckedMail, Val(lblCheckedMail.Text))
+		DesktopSearches = Math.Max(DesktopSearches, Val(lblDesktopSearches.Text))
+		NewsSearches = Math.Max(NewsSearches, Val(lblNewsSearches.Text))
+		Dim writer As New System.Xml.XmlTextWriter(Application.StartupPath & "\data\settings.xml", New System.Text.UnicodeEncoding)
+		With writer
+			.Formatting = System.Xml.Formatting.Indented
+			.Indentation = 3
+			.WriteStartDocument()
+			.WriteComment(":: :: :: :: :: :: :: :: :: :: :: ::")
+			.WriteComment("Do Not Alter These Settings")
+			.WriteComment(":: :: :: :: :: :: :: :: :: :: :: ::")
+			.WriteStartElement("data")
+			.WriteStartElement("settings")
+			.WriteElementString("distribution", Distribution)
+			.WriteElementString("uniqueid", txtUniqueID.Text)
+			.WriteElementString("paypal", PayPal)
+			.WriteElementString("lastmodified", des.Encrypt(CStr(Date.Now)))
+			.WriteElementString("firsttimeuser", "No")
+			.WriteElementString("version", lblVersion.Text)
+			.WriteElementString("googlesearches", CStr(GoogleSearches))
+			.WriteElementString("checkedmail", CStr(CheckedMail))
+			.WriteElementString("desktopsearches", CStr(DesktopSearches))
+			.WriteElementString("newssearches", CStr(NewsSearches))
+			.WriteElementString("licencekey", txtLicenceKey.Text)
+			.WriteElementString("gmailusername", txtUser.Text)
+			.WriteElementString("gmailpassword", txtPass.Text)
+			.WriteElementString("dailytopstories", CStr(rbnDailyTopStories.Checked))
+			.WriteElementString("gadgetsgizmos", CStr(rbnGadgetsGizmos.Checked))
+			.WriteElementString("isitinfrastructure", CStr(rbnISITInfrastructure.Checked))
+			.WriteElementString("medicaltechnologynews", CStr(rbnMedicalTechnologyNews.Checked))
+			.WriteElementString("autostransportation", CStr(rbnAutosTransportation.Checked))
+			.WriteElementString("gamesgaming", CStr(rbnGamesGaming.Checked))
+			.WriteElementString("digitalentertainmentnews", CStr(rbnDigitalEntertainmentNews.Checked))
+			.WriteElementString("macintoshnews", CStr(rbnMacintoshNews.Checked))
+			.WriteElementString("wirelessnews", CStr(rbnWirelessNews.Checked))
+			.WriteElementString("ebusiness", CStr(rbneBusiness.Checked))
+			.WriteElementString("privacysecurityissues", CStr(rbnPrivacySecurityIssues.Checked))
+			.WriteElementString("runstartup", CStr(chkRunStartup.Checked))
+			.WriteEndElement()
+			.Close()
+		End With
+		lblGoogleSearches.Text = CStr(GoogleSearches)
+		lblCheckedMail.Text = CStr(CheckedMail)
+		lblDesktopSearches.Text = CStr(DesktopSearches)
+		lblNewsSearches.Text = CStr(NewsSearches)
+	End Sub
+	
+	Private Sub GoogleMail_CheckedMail()
+		On Error Resume Next 'TERMINATION increment the checkedmail by 1
+		Dim loop1 As Integer
+		Dim CheckedMailDS = New DataSet
+		CheckedMailDS.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
+		CheckedMail = CheckedMailDS.Tables(0).Rows(loop1).Item("checkedmail")
+		CheckedMail = CheckedMail + 1
+		Termination_WriteXML()
+	End Sub
+	
 #End Region
 	
 #Region "Google Mail"
-	
-	Private WithEvents Session As Johnvey.GmailAgent.GmailSession
 	
 	Private Sub GoogleMail_Login()
 		On Error Resume Next 'LOGIN to google mail and check for unread messages
@@ -420,13 +478,20 @@ Partial Public Class frmiGoogle
 		If Response = Johnvey.GmailAgent.GmailAdapter.RequestResponseType.Success Then
 			lblAccountStatus.Text = "You have " & CStr(Session.UnreadThreads.Count) & " unread message(s)."
 			GoogleMail_AddEmails()
-			GoogleMail_CheckedMail()
 		Else
 			lblQuickAccountStatus.Text = "Invalid Gmail username and/or password."
 			lblAccountStatus.Text = lblQuickAccountStatus.Text
 		End If
 		lblQuickAccountStatus.Text = lblAccountStatus.Text
 		tmrGoogleMail.Enabled = True
+	End Sub
+	
+	Private Sub GoogleMail_AddEmails()
+		On Error Resume Next 'LIST the unread messages
+		lstMail.Items.Clear()
+		For Each Thread As Johnvey.GmailAgent.GmailThread In Session.UnreadThreads
+			lstMail.Items.Add(New ListViewItem(New String() {Thread.Subject, Thread.Sender, Thread.Date}))
+		Next
 	End Sub
 	
 #End Region

@@ -324,7 +324,7 @@ Partial Public Class frmiGoogle
 
     End Sub
 
-    Private Sub lblTaltatoWebIncForum_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblTaltatoWebIncForum.LinkClicked
+    Private Sub lblTaltatoWebIncForum_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblIxdaTraIncForum.LinkClicked
 
         On Error Resume Next
 
@@ -333,7 +333,7 @@ Partial Public Class frmiGoogle
 
     End Sub
 
-    Private Sub lblTaltatoWebIncTeam_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblTaltatoWebIncTeam.LinkClicked
+    Private Sub lblTaltatoWebIncTeam_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblIxdaTraIncTeam.LinkClicked
 
         On Error Resume Next
 
@@ -534,7 +534,7 @@ Partial Public Class frmiGoogle
 
     End Sub
 
-    Private Sub cmdQuickGoogleSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuickDesktopSearch.Click
+    Private Sub cmdQuickGoogleSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuickGoogleSearch.Click
 
         On Error Resume Next
 
@@ -615,8 +615,9 @@ Partial Public Class frmiGoogle
 
         Skin_Searching()
 
-        ' Only the main box is updated here. GoogleSearch and the quick box keep the previous
-        ' query, and the search counter is not called.
+        ' GoogleSearch takes the suggestion, so the suggestion is what is searched. The quick box
+        ' keeps the previous query, and the search counter is not called.
+        GoogleSearch = spellsuggestion
         txtGoogleSearch.Text = spellsuggestion
 
         rtbGoogleSearch.Clear()
@@ -794,6 +795,451 @@ Partial Public Class frmiGoogle
 
         Cursor = Cursors.Arrow
 
+
+    End Sub
+
+    Private Sub frmiGoogle_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        On Error Resume Next
+
+        Skin_PreInitialization()
+        tmrInitialization.Enabled = True
+
+    End Sub
+
+    Private Sub tmrInitialization_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrInitialization.Tick
+
+        On Error Resume Next
+
+        ' Each tick runs the step of the next label on the splash panel and moves the bar on
+        Select Case CProgressBar.Value
+            Case 0
+                Validation_LastModified()
+            Case 10
+                Initialization_Tooltips()
+            Case 20
+                Initialization_ReadXML()
+                For Each rbnNewsStories As RadioButton In GroupBox14.Controls
+                    If rbnNewsStories.Checked Then rbnNewsStories_Click(rbnNewsStories, e)
+                Next
+            Case 30
+                Skin_CheckingForUpdates()
+                LiveUpdate_GetUpdate()
+                LiveTips_GetTips()
+                LiveAds_GetAds()
+            Case 40
+                Skin_CheckingMail()
+                GoogleMail_Login()
+        End Select
+
+        CProgressBar.Value = CProgressBar.Value + 10
+
+        If CProgressBar.Value >= CProgressBar.Maximum Then
+            tmrInitialization.Enabled = False
+            Skin_PostInitialization()
+            Skin_General()
+            Skin_Ready()
+        End If
+
+    End Sub
+
+    Private Sub frmiGoogle_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+
+        On Error Resume Next
+
+        Termination_WriteXML()
+        icoiGoogle.Visible = False
+        End
+
+    End Sub
+
+    Private Sub mnuItemUpgrade_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        Start("http://igoogle.vendor.example/uniqueid.php")
+
+    End Sub
+
+    Private Sub mnuItemCheckGmail_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        cmdQuickCheckGmail_Click(sender, e)
+
+    End Sub
+
+    Private Sub mnuItemSearchClipboard_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        txtQuickGoogleSearch.Text = Clipboard.GetText()
+        cmdQuickGoogleSearch_Click(sender, e)
+        Me.Show()
+
+    End Sub
+
+    Private Sub mnuItemGoogleSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        picGoogleSearch_Click(sender, e)
+        Me.Show()
+
+    End Sub
+
+    Private Sub mnuItemGoogleMail_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        picGoogleMail_Click(sender, e)
+        Me.Show()
+
+    End Sub
+
+    Private Sub mnuItemDesktopSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        picDesktopSearch_Click(sender, e)
+        Me.Show()
+
+    End Sub
+
+    Private Sub mnuItemNewsSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        picNewsSearch_Click(sender, e)
+        Me.Show()
+
+    End Sub
+
+    Private Sub mnuItemSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        picSettings_Click(sender, e)
+        Me.Show()
+
+    End Sub
+
+    Private Sub mnuItemSupport_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        picSupport_Click(sender, e)
+        Me.Show()
+
+    End Sub
+
+    Private Sub mnuItemExit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+        Me.Close()
+
+    End Sub
+
+    Private Sub lstMail_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstMail.DoubleClick
+
+        On Error Resume Next
+
+        lblMessageSnippet.Text = Session.UnreadThreads(lstMail.SelectedItems(0).Index).Snippet
+
+    End Sub
+
+    Private Sub tmrGoogleMail_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrGoogleMail.Tick
+
+        On Error Resume Next
+
+        GoogleMail_Login()
+
+        ' sNew holds the unread count of the last notice, or of the first login
+        If Session.UnreadThreads.Count > CInt(sNew) Then
+            GoogleMailNotifier.Show("Google Mail", "You have " & CStr(Session.UnreadThreads.Count - CInt(sNew)) & " new message(s).", 500, 3000, 500)
+            sNew = CStr(Session.UnreadThreads.Count)
+        End If
+
+    End Sub
+
+    Private Sub cmdNewsSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewsSearch.Click
+
+        On Error Resume Next
+
+        Cursor = Cursors.WaitCursor
+
+        Skin_Searching()
+
+        NewsSearch = txtNewsSearch.Text
+
+        txtQuickNewsSearch.Text = NewsSearch
+
+        rtbNewsSearch.Clear()
+
+        NewsSearch_Search()
+
+        NewsSearch_NewsSearches()
+
+        Skin_Ready()
+
+        Cursor = Cursors.Arrow
+
+    End Sub
+
+    Private Sub txtNewsSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNewsSearch.KeyPress
+
+        On Error Resume Next
+
+        If e.KeyChar = Chr(13) Then
+
+            e.Handled = True
+
+            cmdNewsSearch_Click(sender, e)
+
+        End If
+
+    End Sub
+
+    Private Sub cmdQuickNewsSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuickNewsSearch.Click
+
+        On Error Resume Next
+
+        txtNewsSearch.Text = txtQuickNewsSearch.Text
+
+        Skin_NewsSearch()
+
+        cmdNewsSearch_Click(sender, e)
+
+    End Sub
+
+    Private Sub txtQuickNewsSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtQuickNewsSearch.KeyPress
+
+        On Error Resume Next
+
+        If e.KeyChar = Chr(13) Then
+
+            e.Handled = True
+
+            cmdQuickNewsSearch_Click(sender, e)
+
+        End If
+
+    End Sub
+
+    Private Sub rtbNewsSearch_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles rtbNewsSearch.LinkClicked
+
+        On Error Resume Next
+
+        If IsWebLink(e.LinkText) Then
+
+            Start(e.LinkText)
+
+        End If
+
+    End Sub
+
+    Private Sub rbnNewsStories_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnDailyTopStories.Click, rbnGadgetsGizmos.Click, rbnISITInfrastructure.Click, rbnMedicalTechnologyNews.Click, rbnAutosTransportation.Click, rbnGamesGaming.Click, rbnDigitalEntertainmentNews.Click, rbnMacintoshNews.Click, rbnWirelessNews.Click, rbneBusiness.Click, rbnPrivacySecurityIssues.Click
+
+        On Error Resume Next
+
+        ' The News Stories box shows the stories of the chosen category, from the first
+        NewsSearch = sender.Text
+
+        rtbNewsSearch.Clear()
+
+        NewsSearch_Search()
+
+        iNewsStory = 0
+
+        tmrNewsSearch_Tick(sender, e)
+
+        tmrNewsSearch.Enabled = True
+
+    End Sub
+
+    Private Sub tmrNewsSearch_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrNewsSearch.Tick
+
+        On Error Resume Next
+
+        lblTitle.Text = grdNewsSearch(iNewsStory, 1)
+        lblDescription.Text = grdNewsSearch(iNewsStory, 2)
+        lblURL.Text = grdNewsSearch(iNewsStory, 3)
+
+        iNewsStory = Live_NextRow(grdNewsSearch, iNewsStory)
+
+    End Sub
+
+    Private Function Live_NextRow(ByVal grdLive As DataGrid, ByVal iRow As Integer) As Integer
+
+        ' The row after iRow, from the first again after the last
+        Live_NextRow = iRow + 1
+        If Live_NextRow >= Me.BindingContext(grdLive.DataSource, grdLive.DataMember).Count Then Live_NextRow = 0
+
+    End Function
+
+    Private Sub tmrLiveUpdate_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrLiveUpdate.Tick
+
+        On Error Resume Next
+
+        LiveUpdate_GetUpdate()
+
+    End Sub
+
+    Private Sub tmrTips_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrTips.Tick
+
+        On Error Resume Next
+
+        i = Live_NextRow(grdTips, i)
+        lblTips.Text = Strings.Left(grdTips.Item(i, 0), 200)
+
+    End Sub
+
+    Private Sub tmrAds_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrAds.Tick
+
+        On Error Resume Next
+
+        LiveAdsNotifier.Show(grdAds.Item(Ads, 0), grdAds.Item(Ads, 1), 500, 3000, 500)
+        Ads = Live_NextRow(grdAds, Ads)
+
+    End Sub
+
+    Private Sub chkRunStartup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRunStartup.Click
+
+        On Error Resume Next
+
+        If chkRunStartup.Checked Then
+            Dim RunStartup As New frmRunStartup
+            RunStartup.ShowDialog()
+        End If
+
+    End Sub
+
+    Private Sub cmdRestoreDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestoreDefaults.Click
+
+        On Error Resume Next
+
+        ' The preferences a new user starts with
+        rbnDailyTopStories.Checked = True
+        chkRunStartup.Checked = False
+
+        Termination_WriteXML()
+
+    End Sub
+
+    Private Sub cmdDesktopSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDesktopSearch.Click
+
+        On Error Resume Next
+
+        Cursor = Cursors.WaitCursor
+
+        Skin_Searching()
+
+        sTerm = txtDesktopSearch.Text
+
+        txtQuickDesktopSearch.Text = sTerm
+
+        DesktopSearch_Search()
+
+        DesktopSearches = Val(lblDesktopSearches.Text) + 1
+        Termination_WriteXML()
+
+        Skin_Ready()
+
+        Cursor = Cursors.Arrow
+
+    End Sub
+
+    Private Sub txtDesktopSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDesktopSearch.KeyPress
+
+        On Error Resume Next
+
+        If e.KeyChar = Chr(13) Then
+
+            e.Handled = True
+
+            cmdDesktopSearch_Click(sender, e)
+
+        End If
+
+    End Sub
+
+    Private Sub cmdQuickDesktopSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuickDesktopSearch.Click
+
+        On Error Resume Next
+
+        txtDesktopSearch.Text = txtQuickDesktopSearch.Text
+
+        Skin_DesktopSearch()
+
+        cmdDesktopSearch_Click(sender, e)
+
+    End Sub
+
+    Private Sub txtQuickDesktopSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtQuickDesktopSearch.KeyPress
+
+        On Error Resume Next
+
+        If e.KeyChar = Chr(13) Then
+
+            e.Handled = True
+
+            cmdQuickDesktopSearch_Click(sender, e)
+
+        End If
+
+    End Sub
+
+    Private Sub DesktopSearch_Search()
+
+        On Error Resume Next
+
+        ' Lists, counts and shows in the Desktop Browser the files under the user's profile folder
+        ' whose names hold sTerm
+        Dim FoundFiles As Integer
+        Dim Folder As TreeNode
+
+        rtbDesktopSearch.Clear()
+        tvwRoot.Nodes.Clear()
+
+        For Each FoundFile As String In System.IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "*", System.IO.SearchOption.AllDirectories)
+
+            If InStr(System.IO.Path.GetFileName(FoundFile), sTerm, CompareMethod.Text) > 0 Then
+
+                FoundFiles = FoundFiles + 1
+
+                rtbDesktopSearch.AppendText("Name: " & System.IO.Path.GetFileName(FoundFile) & vbNewLine)
+                rtbDesktopSearch.AppendText("Folder: " & System.IO.Path.GetDirectoryName(FoundFile) & vbNewLine & vbNewLine)
+
+                Folder = tvwRoot.Nodes(System.IO.Path.GetDirectoryName(FoundFile))
+                If Folder Is Nothing Then Folder = tvwRoot.Nodes.Add(System.IO.Path.GetDirectoryName(FoundFile), System.IO.Path.GetDirectoryName(FoundFile))
+                Folder.Nodes.Add(System.IO.Path.GetFileName(FoundFile))
+
+            End If
+
+        Next
+
+        tvwRoot.ExpandAll()
+
+        lblDesktopSearchResults.Text = CStr(FoundFiles) & " file(s) found."
+
+    End Sub
+
+    Private Sub rtbDesktopSearch_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rtbDesktopSearch.MouseDown
+
+        On Error Resume Next
+
+        ' A click on a found file's Name line previews the file named there, in the folder below it
+        Dim charline As Integer = rtbDesktopSearch.GetLineFromCharIndex(rtbDesktopSearch.GetCharIndexFromPosition(e.Location))
+
+        If e.Button = Windows.Forms.MouseButtons.Left And Microsoft.VisualBasic.Left(rtbDesktopSearch.Lines(charline), 6) = "Name: " Then
+
+            Dim frmLinkPreview As New frmLinkPreview
+            frmLinkPreview.sURL = System.IO.Path.Combine(Microsoft.VisualBasic.Mid(rtbDesktopSearch.Lines(charline + 1), 9), Microsoft.VisualBasic.Mid(rtbDesktopSearch.Lines(charline), 7))
+            frmLinkPreview.TopMost = True
+            frmLinkPreview.Show()
+
+        End If
 
     End Sub
 

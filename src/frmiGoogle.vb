@@ -226,6 +226,7 @@ Partial Public Class frmiGoogle
     Dim sTerm As String
     Dim iResultsCount As Integer
     Dim Ads As Integer
+    Dim iNewsStory As Integer
     Private components As System.ComponentModel.IContainer
 #End Region
 #Region " Gmail Init "
