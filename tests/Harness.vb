@@ -70,6 +70,10 @@ Friend Module Harness
         Raise(Box, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
     End Sub
 
+    Public Sub ClickMenu(ByVal Main As frmiGoogle, ByVal Text As String)
+        Main.icoiGoogle.ContextMenu.MenuItems.Cast(Of MenuItem).Single(Function(Item) Item.Text = Text).PerformClick()
+    End Sub
+
     Public Function Field(ByVal Owner As Object, ByVal Name As String) As Object
         Return Owner.GetType().GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Owner)
     End Function

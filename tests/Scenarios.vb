@@ -24,7 +24,7 @@ Module Scenarios
                                      Main.txtLicenceKey.Text = "NEWKEY"
                                      Main.rbnGamesGaming.Checked = True
                                      If Arguments.Last = "close" Then Main.Close()
-                                     If Arguments.Last = "exit" Then Main.icoiGoogle.ContextMenu.MenuItems.Cast(Of MenuItem).Single(Function(Item) Item.Text = "&Exit").PerformClick()
+                                     If Arguments.Last = "exit" Then ClickMenu(Main, "&Exit")
                                      Environment.Exit(0)
                                  End Sub)
         Select Case Arguments(0)
@@ -41,6 +41,16 @@ Module Scenarios
             Case "start"
                 ' start [close|exit]: the next start
                 modiGoogle.Main()
+            Case "support"
+                ' support: Need Help? on General, then each link of the manual's index
+                Dim Main As frmiGoogle = OpenMain()
+                Main.cmdSupport.PerformClick()
+                Console.WriteLine("Support: " & Main.grbSupport.Visible)
+                For Each Link As LinkLabel In Main.GroupBox2.Controls.OfType(Of LinkLabel)().OrderBy(Function(Label) Label.Top)
+                    Raise(Link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Link.Links(0)))
+                    Console.WriteLine(Link.Text & " | " & Main.webUserManual.Lines(0))
+                Next
+                Environment.Exit(0)
             Case "desktop"
                 ' desktop TEXT [BOX]: a desktop search under the HOME the test gave, from the
                 ' button or by Enter in a box, on the page or on General
