@@ -13,7 +13,7 @@ Module Scenarios
                                          End Sub)
         ' The main window, once Ready: printed, then, with close or exit last, the Settings page
         ' changed and the program ended that way
-        WhenShown(Of frmiGoogle)(Sub(Main)
+        If Arguments(0) = "firstrun" Or Arguments(0) = "start" Then WhenShown(Of frmiGoogle)(Sub(Main)
                                      WaitFor(Function() Main.Text.EndsWith("Ready..."))
                                      Console.WriteLine(Main.Text)
                                      Console.WriteLine("Progress: " & Main.CProgressBar.Value & " " & Main.Panel.Visible & " " & Main.grbGeneral.Visible)
@@ -54,6 +54,7 @@ Module Scenarios
             Case "desktop"
                 ' desktop TEXT [BOX]: a desktop search under the HOME the test gave, from the
                 ' button or by Enter in a box, on the page or on General
+                Distribution = Setting("distribution")
                 Dim Main As frmiGoogle = OpenMain()
                 Dim Box As TextBox = If(Arguments(2).Contains("Quick"), Main.txtQuickDesktopSearch, Main.txtDesktopSearch)
                 Raise(If(Arguments(2).Contains("Quick"), Main.picGeneral, Main.picDesktopSearch), "OnClick", EventArgs.Empty)
