@@ -987,20 +987,6 @@ Partial Public Class frmiGoogle
 
     End Sub
 
-    Private Sub txtNewsSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNewsSearch.KeyPress
-
-        On Error Resume Next
-
-        If e.KeyChar = Chr(13) Then
-
-            e.Handled = True
-
-            cmdNewsSearch_Click(sender, e)
-
-        End If
-
-    End Sub
-
     Private Sub cmdQuickNewsSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuickNewsSearch.Click
 
         On Error Resume Next
@@ -1010,20 +996,6 @@ Partial Public Class frmiGoogle
         Skin_NewsSearch()
 
         cmdNewsSearch_Click(sender, e)
-
-    End Sub
-
-    Private Sub txtQuickNewsSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtQuickNewsSearch.KeyPress
-
-        On Error Resume Next
-
-        If e.KeyChar = Chr(13) Then
-
-            e.Handled = True
-
-            cmdQuickNewsSearch_Click(sender, e)
-
-        End If
 
     End Sub
 
@@ -1150,15 +1122,19 @@ Partial Public Class frmiGoogle
 
     End Sub
 
-    Private Sub txtDesktopSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDesktopSearch.KeyPress
+    Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNewsSearch.KeyPress, txtQuickNewsSearch.KeyPress, txtDesktopSearch.KeyPress, txtQuickDesktopSearch.KeyPress
 
         On Error Resume Next
 
+        ' Enter in a News or Desktop Search box does what the Search button beside it does
         If e.KeyChar = Chr(13) Then
 
             e.Handled = True
 
-            cmdDesktopSearch_Click(sender, e)
+            If sender Is txtNewsSearch Then cmdNewsSearch_Click(sender, e)
+            If sender Is txtQuickNewsSearch Then cmdQuickNewsSearch_Click(sender, e)
+            If sender Is txtDesktopSearch Then cmdDesktopSearch_Click(sender, e)
+            If sender Is txtQuickDesktopSearch Then cmdQuickDesktopSearch_Click(sender, e)
 
         End If
 
@@ -1173,20 +1149,6 @@ Partial Public Class frmiGoogle
         Skin_DesktopSearch()
 
         cmdDesktopSearch_Click(sender, e)
-
-    End Sub
-
-    Private Sub txtQuickDesktopSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtQuickDesktopSearch.KeyPress
-
-        On Error Resume Next
-
-        If e.KeyChar = Chr(13) Then
-
-            e.Handled = True
-
-            cmdQuickDesktopSearch_Click(sender, e)
-
-        End If
 
     End Sub
 
