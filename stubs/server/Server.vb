@@ -54,14 +54,14 @@ Module Server
             ElseIf Call_.LocalName = "doGoogleSearch" Then
                 Reply(Context, 200, "text/xml", Soap(Search(Parameter(Call_, "q"), CInt(Parameter(Call_, "start")), CInt(Parameter(Call_, "maxResults")))))
             Else
-                Reply(Context, 200, "text/xml", Soap("<doSpellingSuggestionResponse xmlns=""urn:GoogleSearch""><doSpellingSuggestionResult>" & SecurityElement(Suggestion(Parameter(Call_, "phrase"))) & "</doSpellingSuggestionResult></doSpellingSuggestionResponse>"))
+                Reply(Context, 200, "text/xml", Soap("<doSpellingSuggestionResponse xmlns=""urn:GoogleSearch""><doSpellingSuggestionResult>" & Escape(Suggestion(Parameter(Call_, "phrase"))) & "</doSpellingSuggestionResult></doSpellingSuggestionResponse>"))
             End If
         ElseIf Address = "search.wired.com/wnews/default.asp" Then
             Reply(Context, 200, "text/xml", News(Request.QueryString("query")))
         Else
             For Each Page As XmlElement In Pages.DocumentElement.ChildNodes
                 If Page.GetAttribute("url") = "http://" & Address & Request.Url.Query Then
-                    Reply(Context, 200, "text/html", "<html><head><title>" & SecurityElement(Page.GetAttribute("title")) & "</title></head><body><h1>" & SecurityElement(Page.GetAttribute("title")) & "</h1><p>" & SecurityElement(Page.InnerText) & "</p></body></html>")
+                    Reply(Context, 200, "text/html", "<html><head><title>" & Escape(Page.GetAttribute("title")) & "</title></head><body><h1>" & Escape(Page.GetAttribute("title")) & "</h1><p>" & Escape(Page.InnerText) & "</p></body></html>")
                     Exit Sub
                 End If
             Next
@@ -89,7 +89,7 @@ Module Server
         Return "<?xml version=""1.0"" encoding=""utf-8""?><soap:Envelope xmlns:soap=""" & SoapNamespace & """><soap:Body>" & Body & "</soap:Body></soap:Envelope>"
     End Function
 
-    Private Function SecurityElement(ByVal Text As String) As String
+    Private Function Escape(ByVal Text As String) As String
         Return System.Security.SecurityElement.Escape(Text)
     End Function
 
@@ -122,7 +122,7 @@ Module Server
             Dim Text As String = Page.InnerText.Trim()
             Dim At As Integer = Math.Max(0, Regex.Match(Text, "\b" & Regex.Escape(Words(Query)(0)) & "\b", RegexOptions.IgnoreCase).Index - 60)
             Dim Snippet As String = Text.Substring(At, Math.Min(160, Text.Length - At))
-            Result.Append("<ResultElement><title>" & SecurityElement(Bold(Page.GetAttribute("title"), Query)) & "</title><snippet>" & SecurityElement(Bold(Snippet, Query)) & "</snippet><URL>" & SecurityElement(Page.GetAttribute("url")) & "</URL><cachedSize>" & CStr(Text.Length \ 1024 + 1) & "k</cachedSize></ResultElement>")
+            Result.Append("<ResultElement><title>" & Escape(Bold(Page.GetAttribute("title"), Query)) & "</title><snippet>" & Escape(Bold(Snippet, Query)) & "</snippet><URL>" & Escape(Page.GetAttribute("url")) & "</URL><cachedSize>" & CStr(Text.Length \ 1024 + 1) & "k</cachedSize></ResultElement>")
         Next
         Return "<doGoogleSearchResponse xmlns=""urn:GoogleSearch""><doGoogleSearchResult><estimatedTotalResultsCount>" & Found.Count & "</estimatedTotalResultsCount><searchTime>" & Clock.Elapsed.TotalSeconds.ToString(Globalization.CultureInfo.InvariantCulture) & "</searchTime><resultElements>" & Result.ToString() & "</resultElements></doGoogleSearchResult></doGoogleSearchResponse>"
     End Function
