@@ -91,7 +91,8 @@ Partial Public Class frmFirstTimeUser
 
                 .WriteElementString("licencekey", txtLicenceKey.Text)
                 .WriteElementString("gmailusername", txtUsername.Text)
-                .WriteElementString("gmailpassword", txtPassword.Text)
+                ' The password is kept encrypted for this Windows user (DPAPI), never as plain text
+                .WriteElementString("gmailpassword", Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(txtPassword.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)))
 
                 .WriteElementString("dailytopstories", "True")
                 .WriteElementString("gadgetsgizmos", "False")

@@ -6,8 +6,15 @@ Public Class frmRunStartup
 
     If Me.rbnAllUsers.Checked Then
       Dim localMachine As RegistryKey = Registry.LocalMachine
-      ' Opening this key for writing under LocalMachine needs administrator rights, or it throws.
-      Dim lKey As RegistryKey = localMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+      ' Opening this key for writing under LocalMachine needs administrator rights. Without them the
+      ' user is told so, and the dialog stays open to choose the current user instead.
+      Dim lKey As RegistryKey
+      Try
+        lKey = localMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+      Catch ex As System.Security.SecurityException
+        MsgBox("Running iGoogle on startup for all users needs administrator rights.", MsgBoxStyle.Exclamation)
+        Exit Sub
+      End Try
       ' Reusing this value name replaces any earlier entry rather than adding another.
       lKey.SetValue("iGoogle", Application.ExecutablePath)
       lKey.Close()

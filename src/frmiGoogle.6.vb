@@ -50,6 +50,9 @@ Partial Public Class frmiGoogle
 			txtLicenceKey.Text = MD5Identification.Tables(0).Rows(loop1).Item("licencekey")
 			txtUser.Text = MD5Identification.Tables(0).Rows(loop1).Item("gmailusername")
 			txtPass.Text = MD5Identification.Tables(0).Rows(loop1).Item("gmailpassword")
+			' The password is stored encrypted for this Windows user; one that does not decrypt, as in a
+			' settings file written before it was encrypted, is kept as it was read
+			txtPass.Text = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(txtPass.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
 			rbnDailyTopStories.Checked = MD5Identification.Tables(0).Rows(loop1).Item("dailytopstories")
 			rbnGadgetsGizmos.Checked = MD5Identification.Tables(0).Rows(loop1).Item("gadgetsgizmos")
 			rbnISITInfrastructure.Checked = MD5Identification.Tables(0).Rows(loop1).Item("isitinfrastructure")
@@ -257,7 +260,10 @@ Partial Public Class frmiGoogle
 		UpdateData.ReadXml("http://updates.vendor.example/webservice/live/update.xml", XmlReadMode.Auto)
 		iGoogleData = New DataSet
 		iGoogleData.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
-		If UpdateData.Tables(0).Rows(loop1).Item("version") > iGoogleData.Tables(0).Rows(loop1).Item("version") Then
+		' The versions compare as numbers, part by part, so 1.0.10 is newer than 1.0.9. When the feed or
+		' the settings can't be read, bNewer stays False and no update is offered.
+		Dim bNewer As Boolean = New Version(UpdateData.Tables(0).Rows(loop1).Item("version")) > New Version(iGoogleData.Tables(0).Rows(loop1).Item("version"))
+		If bNewer Then
 			With LiveUpdateNotifier
 				LiveUpdateNotifier = New TaskBarNotifier
 				.SetBackgroundBitmap("10_livenotify.bmp", Color.FromArgb(255, 0, 255))
@@ -275,7 +281,8 @@ Partial Public Class frmiGoogle
 				.KeepVisibleOnMouseOver = True
 				.ReShowOnMouseOver = False
 				.Show(UpdateData.Tables(0).Rows(loop1).Item("title"), "A newer version of iGoogle is available!" & vbNewLine & vbNewLine & "You will automatically be directed to the download.", Integer.Parse("500"), Integer.Parse("3000"), Integer.Parse("500"))
-				System.Diagnostics.Process.Start(UpdateData.Tables(0).Rows(loop1).Item("url"))
+				' Only an http or https address from the feed is opened
+				If IsWebLink(UpdateData.Tables(0).Rows(loop1).Item("url")) Then System.Diagnostics.Process.Start(UpdateData.Tables(0).Rows(loop1).Item("url"))
 			End With
 		End If
 		tmrLiveUpdate.Enabled = True
@@ -430,7 +437,7 @@ Partial Public Class frmiGoogle
 			.WriteElementString("newssearches", CStr(NewsSearches))
 			.WriteElementString("licencekey", txtLicenceKey.Text)
 			.WriteElementString("gmailusername", txtUser.Text)
-			.WriteElementString("gmailpassword", txtPass.Text)
+			.WriteElementString("gmailpassword", Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(txtPass.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)))
 			.WriteElementString("dailytopstories", CStr(rbnDailyTopStories.Checked))
 			.WriteElementString("gadgetsgizmos", CStr(rbnGadgetsGizmos.Checked))
 			.WriteElementString("isitinfrastructure", CStr(rbnISITInfrastructure.Checked))

@@ -21,7 +21,7 @@ Partial Public Class frmiGoogle
             ' entities or DTD files.
             settings.DtdProcessing = System.Xml.DtdProcessing.Ignore
             settings.XmlResolver = Nothing
-            Using reader As System.Xml.XmlReader = System.Xml.XmlReader.Create("http://search.wired.com/wnews/default.asp?format=rss&query=" & NewsSearch, settings)
+            Using reader As System.Xml.XmlReader = System.Xml.XmlReader.Create("http://search.wired.com/wnews/default.asp?format=rss&query=" & Uri.EscapeDataString(NewsSearch), settings)
                 xml.ReadXml(reader)
             End Using
 
@@ -43,8 +43,10 @@ Partial Public Class frmiGoogle
 
         End Try
 
-        ' Renders the first ten items, rows 0 to 9, each as Title, Description and URL lines
-        ' followed by a blank line. The blank line is omitted after the last item.
+        ' Renders the first ten items, rows 0 to 9, or as many as the feed holds, each as Title,
+        ' Description and URL lines followed by a blank line. The blank line is omitted after the
+        ' last item.
+        Dim items As Integer = CType(grdNewsSearch.DataSource, DataSet).Tables("item").Rows.Count
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("Title: ")
         ' The color is set before the title is appended so that the appended title text takes the
@@ -57,6 +59,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(0, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 1 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -67,6 +70,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(1, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 2 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -77,6 +81,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(2, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 3 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -87,6 +92,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(3, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 4 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -97,6 +103,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(4, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 5 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -107,6 +114,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(5, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 6 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -117,6 +125,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(6, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 7 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -127,6 +136,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(7, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 8 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -137,6 +147,7 @@ Partial Public Class frmiGoogle
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("URL: " & grdNewsSearch(8, 3))
         rtbNewsSearch.AppendText(vbCrLf)
+        If items = 9 Then Exit Sub
         rtbNewsSearch.AppendText(vbCrLf)
 
         rtbNewsSearch.AppendText("Title: ")
@@ -465,7 +476,7 @@ Partial Public Class frmiGoogle
 
         On Error Resume Next
 
-        Start(lblURL.Text)
+        If IsWebLink(lblURL.Text) Then Start(lblURL.Text)
 
     End Sub
 
@@ -640,7 +651,7 @@ Partial Public Class frmiGoogle
 
         ' "%3A" is the URL-encoded colon, which gives the query "define:" followed by the label
         ' text.
-        Start("http://www.google.com/search?hl=en&lr=&q=define%3A" & lblDefinitionSuggestion.Text)
+        Start("http://www.google.com/search?hl=en&lr=&q=define%3A" & Uri.EscapeDataString(lblDefinitionSuggestion.Text))
 
 
     End Sub
@@ -650,7 +661,7 @@ Partial Public Class frmiGoogle
         On Error Resume Next
 
         ' This uses the last stored query, not the current contents of the text box.
-        Start("http://www.google.com/search?hl=en&q=related:" & GoogleSearch)
+        Start("http://www.google.com/search?hl=en&q=related:" & Uri.EscapeDataString(GoogleSearch))
 
 
     End Sub
@@ -659,7 +670,7 @@ Partial Public Class frmiGoogle
 
         On Error Resume Next
 
-        Start("http://www.google.com/search?hl=en&q=" & GoogleSearch)
+        Start("http://www.google.com/search?hl=en&q=" & Uri.EscapeDataString(GoogleSearch))
 
 
     End Sub
@@ -722,6 +733,7 @@ Partial Public Class frmiGoogle
         ' wherever the selection currently starts.
         charpos = rtbGoogleSearch.SelectionStart
         charline = RTB.GetLineFromCharIndex(charpos)
+        RTB.Dispose()
 
         If e.Button = Windows.Forms.MouseButtons.Left And bCtrl = True Then
 

@@ -14,7 +14,7 @@ Public Class NewsSearchTests
                 Main.rtbNewsSearch.Text = "Old results"
                 Search()
                 Dim Results As String = Main.rtbNewsSearch.Text
-                Assert.StartsWith(vbCrLf & "Title: Space agency schedules a new lunar mission for nex" & vbCrLf & "Description: The launch is planned for next spring with a crew of four." & vbCrLf & "URL: http://www.wired.example/news/2026/lunar.html" & vbCrLf, Results)
+                Assert.Equal(vbCrLf & "Title: Space agency schedules a new lunar mission for nex" & vbCrLf & "Description: The launch is planned for next spring with a crew of four." & vbCrLf & "URL: http://www.wired.example/news/2026/lunar.html" & vbCrLf, Results)
                 Main.rtbNewsSearch.Select(Results.IndexOf("Space"), 5)
                 Assert.Equal(Color.Green.ToArgb(), Main.rtbNewsSearch.SelectionColor.ToArgb())
                 Assert.True(Main.grbNewsSearch.Visible)

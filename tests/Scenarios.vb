@@ -19,7 +19,7 @@ Module Scenarios
                                      Console.WriteLine("Progress: " & Main.CProgressBar.Value & " " & Main.Panel.Visible & " " & Main.grbGeneral.Visible)
                                      Console.WriteLine("General: " & String.Join(" ", Main.lblVersion.Text, Main.lblDistribution.Text, Main.lblGoogleSearches.Text, Main.lblCheckedMail.Text, Main.lblDesktopSearches.Text, Main.lblNewsSearches.Text))
                                      Console.WriteLine("Tray: " & Main.icoiGoogle.Text & ", " & Main.icoiGoogle.ContextMenu.MenuItems(0).Text)
-                                     Console.WriteLine("Settings: " & String.Join(" ", Main.txtUser.Text, Main.txtLicenceKey.Text, Main.rbnGamesGaming.Checked, Main.rbnDailyTopStories.Checked, Main.chkRunStartup.Checked))
+                                     Console.WriteLine("Settings: " & String.Join(" ", Main.txtUser.Text, Main.txtLicenceKey.Text, Main.rbnGamesGaming.Checked, Main.rbnDailyTopStories.Checked, Main.chkRunStartup.Checked, Main.txtPass.Text))
                                      Main.txtUser.Text = "other.user"
                                      Main.txtLicenceKey.Text = "NEWKEY"
                                      Main.rbnGamesGaming.Checked = True
@@ -37,6 +37,7 @@ Module Scenarios
                 FirstRun.txtLicenceKey.Text = Arguments(1).Trim("-"c)
                 FirstRun.txtUniqueID.Text = Arguments(2).Trim("-"c)
                 FirstRun.txtPayPalEmail.Text = Arguments(3).Trim("-"c)
+                FirstRun.txtPassword.Text = "secret"
                 FirstRun.cmdContinue.PerformClick()
             Case "start"
                 ' start [close|exit]: the next start

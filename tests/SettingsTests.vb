@@ -80,7 +80,7 @@ Public Class SettingsTests
     Public Sub LiveUpdateTipsAndAdsComeInTurn()
         WriteSettings()
         Using Main As frmiGoogle = OpenMain()
-            Assert.StartsWith("A newer version of iGoogle is available!", Notice("iGoogle 1.0.1").ContentText)
+            Assert.StartsWith("A newer version of iGoogle is available!", Notice("iGoogle 1.0.10").ContentText)
             Dim Tips As New List(Of String)
             For Tick As Integer = 0 To 3
                 Tips.Add(Main.lblTips.Text)
@@ -93,6 +93,15 @@ Public Class SettingsTests
                 Assert.NotNull(Notice(Ad))
             Next
             Assert.Equal("iGoogle Plus shows no ads.", Notice("Go Plus").ContentText)
+        End Using
+        ' 1.0.10 is newer than 1.0.9, and older than 1.0.11
+        WriteSettings("version=1.0.9")
+        Using Main As frmiGoogle = OpenMain()
+            Assert.NotNull(Notice("iGoogle 1.0.10"))
+        End Using
+        WriteSettings("version=1.0.11")
+        Using Main As frmiGoogle = OpenMain()
+            Assert.Null(Notice("iGoogle 1.0.10"))
         End Using
     End Sub
 

@@ -5,6 +5,9 @@ Public Class StartTests
         Dim Output As String = RunScenario(Nothing, "firstrun", "KEY", "-", "-")
         Assert.Equal("Lite", Setting("distribution"))
         Assert.Equal("iGoogle Lite - Ready..." & vbLf & "Progress: 50 False True" & vbLf & "General: 1.0.0 Lite 0 0 0 0" & vbLf & "Tray: iGoogle Lite, Upgrade", String.Join(vbLf, Output.Split(vbLf).Take(4)))
+        ' The mail password is stored encrypted and read back
+        Assert.NotEqual("secret", Setting("gmailpassword"))
+        Assert.EndsWith(" secret", Output.Split(vbLf)(4))
     End Sub
 
     <Fact>
@@ -56,6 +59,7 @@ Public Class StartTests
         Dim Output As String = RunScenario(Nothing, "start", "close")
         Assert.StartsWith("iGoogle Lite - Ready...", Output)
         Assert.Equal("other.user NEWKEY True False 4", String.Join(" ", Setting("gmailusername"), Setting("licencekey"), Setting("gamesgaming"), Setting("dailytopstories"), Setting("checkedmail")))
+        Assert.NotEqual("secret", Setting("gmailpassword"))
     End Sub
 
 End Class
