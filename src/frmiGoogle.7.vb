@@ -46,7 +46,7 @@ Partial Public Class frmiGoogle
         ' Renders the first ten items, rows 0 to 9, or as many as the feed holds, each as Title,
         ' Description and URL lines followed by a blank line. The blank line is omitted after the
         ' last item.
-        Dim items As Integer = CType(grdNewsSearch.DataSource, DataSet).Tables("item").Rows.Count
+        Dim items As Integer = Me.BindingContext(grdNewsSearch.DataSource, grdNewsSearch.DataMember).Count
         rtbNewsSearch.AppendText(vbCrLf)
         rtbNewsSearch.AppendText("Title: ")
         ' The color is set before the title is appended so that the appended title text takes the
