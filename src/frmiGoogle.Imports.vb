@@ -1,6 +1,9 @@
 Option Strict On
 Option Explicit On 
 
+Imports AxSHDocVw
+Imports System.Web
+Imports System.Xml.Serialization
 Imports System.Threading
 Imports System.Net.Sockets
 Imports System.Security

@@ -1,9 +1,0 @@
-Imports AxSHDocVw
-Imports System.Web
-Imports System.Xml.Serialization
-Imports System.Threading
-
-Partial Public Class frmiGoogle
-    Inherits System.Windows.Forms.Form
-
-End Class
