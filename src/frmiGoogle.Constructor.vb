@@ -15,9 +15,6 @@ Partial Public Class frmiGoogle
 		InitializeComponent()
 
 		'Add any initialization after the InitializeComponent() call
-		Dim intCount As Integer
-		Dim intRowCount As Integer
-
 		' Setup Context Menu
 		Dim dSet As DataSet = New DataSet()
 
@@ -30,18 +27,16 @@ Partial Public Class frmiGoogle
 		Dim objSettings As System.Windows.Forms.MenuItem = New System.Windows.Forms.MenuItem
 		Dim objSupport As System.Windows.Forms.MenuItem = New System.Windows.Forms.MenuItem
 		Dim objClose As System.Windows.Forms.MenuItem = New System.Windows.Forms.MenuItem
-		Dim objShortcutsMode As System.Windows.Forms.MenuItem = New System.Windows.Forms.MenuItem
-		Dim objGoogle As System.Windows.Forms.MenuItem = New System.Windows.Forms.MenuItem
+		Dim objSeparator1 As System.Windows.Forms.MenuItem = New System.Windows.Forms.MenuItem
+		Dim objSeparator2 As System.Windows.Forms.MenuItem = New System.Windows.Forms.MenuItem
 
 		' The constructor throws unless settings.xml exists under data beside the executable, and
 		' its first table has at least one row with a distribution column.
 		dSet.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
-		intRowCount = dSet.Tables(0).Rows.Count
 
-		' intCount is never assigned, so only the first row of settings.xml is consulted. The
-		' value must be exactly "Lite" or "Plus". Any other value leaves the tray icon with no
-		' context menu.
-		If dSet.Tables(0).Rows(intCount)("distribution") = "Lite" Then
+		' Only the first row of settings.xml is consulted. The value must be exactly "Lite" or
+		' "Plus". Any other value leaves the tray icon with no context menu.
+		If dSet.Tables(0).Rows(0)("distribution") = "Lite" Then
 			' NotifyIcon.Text is limited to 63 characters, so keep any longer distribution label
 			' short.
 			Me.icoiGoogle.Text = "iGoogle Lite"
@@ -60,19 +55,18 @@ Partial Public Class frmiGoogle
 			objSettings.Text = "S&ettings"
 			objSupport.Text = "S&upport"
 			objClose.Text = "&Exit"
-			' A MenuItem whose Text is "-" is drawn as a separator, so objShortcutsMode and
-			' objGoogle act only as dividers despite their names.
-			objShortcutsMode.Text = "-"
-			objGoogle.Text = "-"
+			' A MenuItem whose Text is "-" is drawn as a separator.
+			objSeparator1.Text = "-"
+			objSeparator2.Text = "-"
 			objSeparator.Text = "-"
 
 			' Lite puts Upgrade first with a divider under it. Plus has no Upgrade entry and
 			' places its dividers differently, so keep the two orders in step when adding items.
 			cmMenu.MenuItems.Add(objUpgrade)
-			cmMenu.MenuItems.Add(objShortcutsMode)
+			cmMenu.MenuItems.Add(objSeparator1)
 			cmMenu.MenuItems.Add(objMail)
 			cmMenu.MenuItems.Add(objClipboardSearch)
-			cmMenu.MenuItems.Add(objGoogle)
+			cmMenu.MenuItems.Add(objSeparator2)
 			cmMenu.MenuItems.Add(objGoogleSearch)
 			cmMenu.MenuItems.Add(objGoogleMail)
 			cmMenu.MenuItems.Add(objDesktopSearch)
@@ -85,7 +79,7 @@ Partial Public Class frmiGoogle
 			' Upgrade is wired here because objUpgrade exists only in this branch.
 			AddHandler objUpgrade.Click, AddressOf Me.mnuItemUpgrade_Click
 
-		ElseIf dSet.Tables(0).Rows(intCount)("distribution") = "Plus" Then
+		ElseIf dSet.Tables(0).Rows(0)("distribution") = "Plus" Then
 			Me.icoiGoogle.Text = "iGoogle Plus"
 			Dim cmMenu As ContextMenu = New ContextMenu
 			Me.icoiGoogle.ContextMenu = cmMenu
@@ -99,19 +93,19 @@ Partial Public Class frmiGoogle
 			objSettings.Text = "S&ettings"
 			objSupport.Text = "S&upport"
 			objClose.Text = "&Exit"
-			objShortcutsMode.Text = "-"
-			objGoogle.Text = "-"
+			objSeparator1.Text = "-"
+			objSeparator2.Text = "-"
 
 			cmMenu.MenuItems.Add(objMail)
 			cmMenu.MenuItems.Add(objClipboardSearch)
-			cmMenu.MenuItems.Add(objShortcutsMode)
+			cmMenu.MenuItems.Add(objSeparator1)
 			cmMenu.MenuItems.Add(objGoogleSearch)
 			cmMenu.MenuItems.Add(objGoogleMail)
 			cmMenu.MenuItems.Add(objDesktopSearch)
 			cmMenu.MenuItems.Add(objNewsSearch)
 			cmMenu.MenuItems.Add(objSettings)
 			cmMenu.MenuItems.Add(objSupport)
-			cmMenu.MenuItems.Add(objGoogle)
+			cmMenu.MenuItems.Add(objSeparator2)
 			cmMenu.MenuItems.Add(objClose)
 		End If
 
