@@ -165,13 +165,11 @@ Partial Public Class frmiGoogle
         ' NewsSearches at its previous value, and Termination_WriteXML still runs.
         On Error Resume Next
 
-        ' The variable is never assigned, so it stays 0 and the count is always read from the
-        ' first row of the settings table.
-        Dim current_user As Integer
+        ' The count is always read from the first row of the settings table.
         Dim xml As New DataSet
         xml.ReadXml(Application.StartupPath & "\data\settings.xml")
 
-        NewsSearches = xml.Tables(0).Rows(current_user).Item("newssearches")
+        NewsSearches = xml.Tables(0).Rows(0).Item("newssearches")
         ' The count is incremented in memory only. The settings file is touched only through
         ' Termination_WriteXML.
         NewsSearches = NewsSearches + 1
@@ -1074,8 +1072,8 @@ Partial Public Class frmiGoogle
 
         On Error Resume Next
 
-        i = Live_NextRow(grdTips, i)
-        lblTips.Text = Strings.Left(grdTips.Item(i, 0), 200)
+        iTip = Live_NextRow(grdTips, iTip)
+        lblTips.Text = Strings.Left(grdTips.Item(iTip, 0), 200)
 
     End Sub
 

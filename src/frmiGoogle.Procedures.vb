@@ -29,42 +29,39 @@ Partial Public Class frmiGoogle
 	
 	Private Sub Initialization_ReadXML()
 		On Error Resume Next 'INITIALIZES pulling Data from XML
-		Dim loop1 As Integer
-		Dim rowCount As Integer
-		Dim MD5Identification = New DataSet
-		MD5Identification.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
-		rowCount = MD5Identification.Tables(0).Rows.Count
-		If MD5Identification.Tables(0).Rows(loop1).Item("firsttimeuser") = "No" Then
+		Dim iGoogleData = New DataSet
+		iGoogleData.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
+		If iGoogleData.Tables(0).Rows(0).Item("firsttimeuser") = "No" Then
 			Me.Show()
-			lblVersion.Text = MD5Identification.Tables(0).Rows(loop1).Item("version")
-			lblDistribution.Text = MD5Identification.Tables(0).Rows(loop1).Item("distribution")
-			lblGoogleSearches.Text = MD5Identification.Tables(0).Rows(loop1).Item("googlesearches")
-			lblCheckedMail.Text = MD5Identification.Tables(0).Rows(loop1).Item("checkedmail")
-			lblDesktopSearches.Text = MD5Identification.Tables(0).Rows(loop1).Item("desktopsearches")
-			lblNewsSearches.Text = MD5Identification.Tables(0).Rows(loop1).Item("newssearches")
-			If MD5Identification.Tables(0).Rows(loop1).Item("uniqueid") <> "" Then
-				txtUniqueID.Text = MD5Identification.Tables(0).Rows(loop1).Item("uniqueid")
+			lblVersion.Text = iGoogleData.Tables(0).Rows(0).Item("version")
+			lblDistribution.Text = iGoogleData.Tables(0).Rows(0).Item("distribution")
+			lblGoogleSearches.Text = iGoogleData.Tables(0).Rows(0).Item("googlesearches")
+			lblCheckedMail.Text = iGoogleData.Tables(0).Rows(0).Item("checkedmail")
+			lblDesktopSearches.Text = iGoogleData.Tables(0).Rows(0).Item("desktopsearches")
+			lblNewsSearches.Text = iGoogleData.Tables(0).Rows(0).Item("newssearches")
+			If iGoogleData.Tables(0).Rows(0).Item("uniqueid") <> "" Then
+				txtUniqueID.Text = iGoogleData.Tables(0).Rows(0).Item("uniqueid")
 			Else
 				txtUniqueID.Text = DUMMY
 			End If
-			txtLicenceKey.Text = MD5Identification.Tables(0).Rows(loop1).Item("licencekey")
-			txtUser.Text = MD5Identification.Tables(0).Rows(loop1).Item("gmailusername")
-			txtPass.Text = MD5Identification.Tables(0).Rows(loop1).Item("gmailpassword")
+			txtLicenceKey.Text = iGoogleData.Tables(0).Rows(0).Item("licencekey")
+			txtUser.Text = iGoogleData.Tables(0).Rows(0).Item("gmailusername")
+			txtPass.Text = iGoogleData.Tables(0).Rows(0).Item("gmailpassword")
 			' The password is stored encrypted for this Windows user; one that does not decrypt, as in a
 			' settings file written before it was encrypted, is kept as it was read
 			txtPass.Text = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(txtPass.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
-			rbnDailyTopStories.Checked = MD5Identification.Tables(0).Rows(loop1).Item("dailytopstories")
-			rbnGadgetsGizmos.Checked = MD5Identification.Tables(0).Rows(loop1).Item("gadgetsgizmos")
-			rbnISITInfrastructure.Checked = MD5Identification.Tables(0).Rows(loop1).Item("isitinfrastructure")
-			rbnMedicalTechnologyNews.Checked = MD5Identification.Tables(0).Rows(loop1).Item("medicaltechnologynews")
-			rbnAutosTransportation.Checked = MD5Identification.Tables(0).Rows(loop1).Item("autostransportation")
-			rbnGamesGaming.Checked = MD5Identification.Tables(0).Rows(loop1).Item("gamesgaming")
-			rbnDigitalEntertainmentNews.Checked = MD5Identification.Tables(0).Rows(loop1).Item("digitalentertainmentnews")
-			rbnMacintoshNews.Checked = MD5Identification.Tables(0).Rows(loop1).Item("macintoshnews")
-			rbnWirelessNews.Checked = MD5Identification.Tables(0).Rows(loop1).Item("wirelessnews")
-			rbneBusiness.Checked = MD5Identification.Tables(0).Rows(loop1).Item("ebusiness")
-			rbnPrivacySecurityIssues.Checked = MD5Identification.Tables(0).Rows(loop1).Item("privacysecurityissues")
-			chkRunStartup.Checked = MD5Identification.Tables(0).Rows(loop1).Item("runstartup")
+			rbnDailyTopStories.Checked = iGoogleData.Tables(0).Rows(0).Item("dailytopstories")
+			rbnGadgetsGizmos.Checked = iGoogleData.Tables(0).Rows(0).Item("gadgetsgizmos")
+			rbnISITInfrastructure.Checked = iGoogleData.Tables(0).Rows(0).Item("isitinfrastructure")
+			rbnMedicalTechnologyNews.Checked = iGoogleData.Tables(0).Rows(0).Item("medicaltechnologynews")
+			rbnAutosTransportation.Checked = iGoogleData.Tables(0).Rows(0).Item("autostransportation")
+			rbnGamesGaming.Checked = iGoogleData.Tables(0).Rows(0).Item("gamesgaming")
+			rbnDigitalEntertainmentNews.Checked = iGoogleData.Tables(0).Rows(0).Item("digitalentertainmentnews")
+			rbnMacintoshNews.Checked = iGoogleData.Tables(0).Rows(0).Item("macintoshnews")
+			rbnWirelessNews.Checked = iGoogleData.Tables(0).Rows(0).Item("wirelessnews")
+			rbneBusiness.Checked = iGoogleData.Tables(0).Rows(0).Item("ebusiness")
+			rbnPrivacySecurityIssues.Checked = iGoogleData.Tables(0).Rows(0).Item("privacysecurityissues")
+			chkRunStartup.Checked = iGoogleData.Tables(0).Rows(0).Item("runstartup")
 		Else
 			Me.Hide()
 			Dim ActivationWelcome As New Form
@@ -254,7 +251,6 @@ Partial Public Class frmiGoogle
 	
 	Private Sub LiveUpdate_GetUpdate()
 		On Error Resume Next 'LIVE check for updates
-		Dim loop1 As Integer
 		Dim iGoogleData As DataSet
 		Dim UpdateData = New DataSet
 		UpdateData.ReadXml("http://updates.vendor.example/webservice/live/update.xml", XmlReadMode.Auto)
@@ -262,7 +258,7 @@ Partial Public Class frmiGoogle
 		iGoogleData.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
 		' The versions compare as numbers, part by part, so 1.0.10 is newer than 1.0.9. When the feed or
 		' the settings can't be read, bNewer stays False and no update is offered.
-		Dim bNewer As Boolean = New Version(UpdateData.Tables(0).Rows(loop1).Item("version")) > New Version(iGoogleData.Tables(0).Rows(loop1).Item("version"))
+		Dim bNewer As Boolean = New Version(UpdateData.Tables(0).Rows(0).Item("version")) > New Version(iGoogleData.Tables(0).Rows(0).Item("version"))
 		If bNewer Then
 			With LiveUpdateNotifier
 				LiveUpdateNotifier = New TaskBarNotifier
@@ -280,9 +276,9 @@ Partial Public Class frmiGoogle
 				.DrawTextFocusRect = True
 				.KeepVisibleOnMouseOver = True
 				.ReShowOnMouseOver = False
-				.Show(UpdateData.Tables(0).Rows(loop1).Item("title"), "A newer version of iGoogle is available!" & vbNewLine & vbNewLine & "You will automatically be directed to the download.", Integer.Parse("500"), Integer.Parse("3000"), Integer.Parse("500"))
+				.Show(UpdateData.Tables(0).Rows(0).Item("title"), "A newer version of iGoogle is available!" & vbNewLine & vbNewLine & "You will automatically be directed to the download.", 500, 3000, 500)
 				' Only an http or https address from the feed is opened
-				If IsWebLink(UpdateData.Tables(0).Rows(loop1).Item("url")) Then System.Diagnostics.Process.Start(UpdateData.Tables(0).Rows(loop1).Item("url"))
+				If IsWebLink(UpdateData.Tables(0).Rows(0).Item("url")) Then System.Diagnostics.Process.Start(UpdateData.Tables(0).Rows(0).Item("url"))
 			End With
 		End If
 		tmrLiveUpdate.Enabled = True
@@ -298,7 +294,7 @@ Partial Public Class frmiGoogle
 		LiveTips.ReadXml("http://updates.vendor.example/webservice/live/tips.xml")
 		grdTips.DataMember = "tip"
 		grdTips.DataSource = LiveTips
-		lblTips.Text = Strings.Left(grdTips.Item(i, 0), 200)
+		lblTips.Text = Strings.Left(grdTips.Item(iTip, 0), 200)
 		tmrTips.Enabled = True
 	End Sub
 	
@@ -338,16 +334,13 @@ Partial Public Class frmiGoogle
 		lblMoreResults.Text = ""
 		Dim service = New iGoogle.com.google.api.GoogleSearchService
 		Dim result As iGoogle.com.google.api.GoogleSearchResult
-		Dim sUrl As Object() = Nothing
 		Dim i As Integer
-		Dim GoogleSearchData = New DataSet()
 		Dim LicenceKey As String = txtLicenceKey.Text
 		result = service.doGoogleSearch(LicenceKey, GoogleSearch, CInt(startvalue), CInt(endvalue), False, "", False, "", "", "")
-		ReDim sUrl(result.estimatedTotalResultsCount - 1)
 		spellsuggestion = service.doSpellingSuggestion(LicenceKey, GoogleSearch)
 		If spellsuggestion <> "" Then
 			lblTotalResults.Text = "Total Results Found : " & CStr(result.estimatedTotalResultsCount)
-			lblSearchTime.Text = "Searched In: " & CDbl(result.searchTime) & " seconds"
+			lblSearchTime.Text = "Searched In: " & result.searchTime & " seconds"
 			lblSpellingStatus.Text = "Did you mean:"
 			lblSpellingSuggestion.Enabled = True
 			lblSpellingSuggestion.Text = spellsuggestion
@@ -358,7 +351,7 @@ Partial Public Class frmiGoogle
 			lblMoreResults.Text = "More Results"
 		Else
 			lblTotalResults.Text = "Total Results Found : " & CStr(result.estimatedTotalResultsCount)
-			lblSearchTime.Text = "Searched In: " & CDbl(result.searchTime) & " seconds"
+			lblSearchTime.Text = "Searched In: " & result.searchTime & " seconds"
 			lblSpellingStatus.Text = "Did you mean:"
 			lblSpellingSuggestion.Enabled = False
 			lblSpellingSuggestion.Text = "No spelling suggestions available!"
@@ -369,7 +362,6 @@ Partial Public Class frmiGoogle
 			lblMoreResults.Text = "More Results"
 		End If
 		For i = 0 To result.resultElements.GetUpperBound(0)
-			sUrl(i) = result.resultElements(i).title
 			'Cleaning the title by suppressing the <b> and </b>
 			result.resultElements(i).title = Replace(Replace(result.resultElements(i).title, "<b>", "", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
 			result.resultElements(i).title = Replace(Replace(result.resultElements(i).title, "</b>", "", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
@@ -382,11 +374,11 @@ Partial Public Class frmiGoogle
 			result.resultElements(i).snippet = Replace(Replace(result.resultElements(i).snippet, "<b>", "", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
 			result.resultElements(i).snippet = Replace(Replace(result.resultElements(i).snippet, "</b>", "", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
 			result.resultElements(i).snippet = Replace(Replace(result.resultElements(i).snippet, "<br>", " ", 1, -1, CompareMethod.Binary), "&#39;", "'", 1, -1, CompareMethod.Binary)
-			rtbGoogleSearch.AppendText("Description: " & CStr(result.resultElements(i).snippet))
+			rtbGoogleSearch.AppendText("Description: " & result.resultElements(i).snippet)
 			rtbGoogleSearch.AppendText(vbNewLine)
-			rtbGoogleSearch.AppendText("URL: " & CStr(result.resultElements(i).URL))
+			rtbGoogleSearch.AppendText("URL: " & result.resultElements(i).URL)
 			rtbGoogleSearch.AppendText(vbNewLine)
-			rtbGoogleSearch.AppendText("Cache: " & CStr(result.resultElements(i).cachedSize))
+			rtbGoogleSearch.AppendText("Cache: " & result.resultElements(i).cachedSize)
 			rtbGoogleSearch.AppendText(vbNewLine)
 		Next i
 	End Sub
@@ -399,12 +391,9 @@ Partial Public Class frmiGoogle
 	
 	Private Sub GoogleSearch_GoogleSearches()
 		On Error Resume Next 'TERMINATION increment the googlesearches by 1
-		Dim loop1 As Integer
-		Dim rowCount As Integer
 		Dim GoogleSearchesDS = New DataSet
 		GoogleSearchesDS.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
-		rowCount = GoogleSearchesDS.Tables(0).Rows.Count
-		GoogleSearches = GoogleSearchesDS.Tables(0).Rows(loop1).Item("googlesearches")
+		GoogleSearches = GoogleSearchesDS.Tables(0).Rows(0).Item("googlesearches")
 		GoogleSearches = GoogleSearches + 1
 		Termination_WriteXML()
 	End Sub
@@ -461,10 +450,9 @@ Partial Public Class frmiGoogle
 	
 	Private Sub GoogleMail_CheckedMail()
 		On Error Resume Next 'TERMINATION increment the checkedmail by 1
-		Dim loop1 As Integer
 		Dim CheckedMailDS = New DataSet
 		CheckedMailDS.ReadXml(Application.StartupPath & "\data\settings.xml", XmlReadMode.Auto)
-		CheckedMail = CheckedMailDS.Tables(0).Rows(loop1).Item("checkedmail")
+		CheckedMail = CheckedMailDS.Tables(0).Rows(0).Item("checkedmail")
 		CheckedMail = CheckedMail + 1
 		Termination_WriteXML()
 	End Sub

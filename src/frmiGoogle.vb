@@ -208,7 +208,7 @@ Partial Public Class frmiGoogle
     ''' Being class-level, the value persists between calls and is shared by every method that uses
     ''' it. A method must set it before reading it.
     ''' </summary>
-    Dim i As Int32
+    Dim iTip As Int32
     Dim GoogleSearch As String
     Dim NewsSearch As String
     ''' <summary>
@@ -224,7 +224,6 @@ Partial Public Class frmiGoogle
     ''' </summary>
     Dim bCtrl As Boolean
     Dim sTerm As String
-    Dim iResultsCount As Integer
     Dim Ads As Integer
     Dim iNewsStory As Integer
     Private components As System.ComponentModel.IContainer
