@@ -32,12 +32,11 @@ Partial Public Class frmFirstTimeUser
             ' Assign a value for the control working sessions
 
             cmdContinue.Text = "Processing...Please Wait."
-            cmdContinue.Enabled = "False"
+            cmdContinue.Enabled = False
 
             ' Create a XMLtextWriter for writing the XML file
 
-            Dim theUTF8 As UnicodeEncoding = New UnicodeEncoding
-            Dim writer As XmlTextWriter = New XmlTextWriter(Application.StartupPath & "\data\settings.xml", theUTF8)
+            Dim writer As XmlTextWriter = New XmlTextWriter(Application.StartupPath & "\data\settings.xml", New UnicodeEncoding)
 
 
             With writer
@@ -207,7 +206,7 @@ Passed_XML:
 
     End Sub
 
-    Private Sub frmiGoogle_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmFirstTimeUser_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         On Error Resume Next
         End
