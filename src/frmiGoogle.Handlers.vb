@@ -514,7 +514,7 @@ Partial Public Class frmiGoogle
 
         On Error Resume Next
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
 
 
             Cursor = Cursors.WaitCursor
@@ -577,7 +577,7 @@ Partial Public Class frmiGoogle
 
         On Error Resume Next
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
 
 
             Cursor = Cursors.WaitCursor
@@ -1137,7 +1137,7 @@ Partial Public Class frmiGoogle
         On Error Resume Next
 
         ' Enter in a News or Desktop Search box does what the Search button beside it does
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
 
             e.Handled = True
 
