@@ -160,10 +160,10 @@ Public Class TaskBarNotifier
         Dim Format As New StringFormat
         Format.Trimming = StringTrimming.EllipsisWord
         Using Brush As New SolidBrush(NormalTitleColor)
-            e.Graphics.DrawString(strTitle, NormalTitleFont, Brush, RectangleF.op_Implicit(TitleRectangle), Format)
+            e.Graphics.DrawString(strTitle, NormalTitleFont, Brush, TitleRectangle, Format)
         End Using
         Using Brush As New SolidBrush(NormalContentColor)
-            e.Graphics.DrawString(strText, NormalContentFont, Brush, RectangleF.op_Implicit(TextRectangle), Format)
+            e.Graphics.DrawString(strText, NormalContentFont, Brush, TextRectangle, Format)
         End Using
         If DrawTextFocusRect Then ControlPaint.DrawFocusRectangle(e.Graphics, TextRectangle)
     End Sub

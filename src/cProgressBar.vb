@@ -94,7 +94,7 @@ Public Class cProgressBar
             Format.Alignment = StringAlignment.Center
             Format.LineAlignment = StringAlignment.Center
             Using Brush As New SolidBrush(Me.ForeColor)
-                e.Graphics.DrawString(CStr(CInt(100 * iValue / iMaximum)) & "%", Me.Font, Brush, RectangleF.op_Implicit(Me.ClientRectangle), Format)
+                e.Graphics.DrawString(CStr(CInt(100 * iValue / iMaximum)) & "%", Me.Font, Brush, Me.ClientRectangle, Format)
             End Using
         End If
     End Sub
