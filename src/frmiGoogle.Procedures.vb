@@ -399,7 +399,7 @@ Partial Public Class frmiGoogle
 	End Sub
 	
 	Private Sub Termination_WriteXML()
-		On Error Resume Next 'TERMINATION write the settings.xml anew, keeping the counts no job raised
+		On Error Resume Next 'TERMINATION write the settings.xml anew, keeping the higher of each count and its label
 		GoogleSearches = Math.Max(GoogleSearches, Val(lblGoogleSearches.Text))
 		CheckedMail = Math.Max(CheckedMail, Val(lblCheckedMail.Text))
 		DesktopSearches = Math.Max(DesktopSearches, Val(lblDesktopSearches.Text))
